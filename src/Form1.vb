@@ -462,7 +462,7 @@ Public Class Form1
                 curUrl = AppDomain.CurrentDomain.SetupInformation.ApplicationBase + "关键字.txt"
                 INI.WriteINI("Config", "关键词路径", curUrl, iniPath)
             End If
-            For Each str In CheckedListBox1.Items
+            For Each str As Object In CheckedListBox1.Items
                 If strTxt = Nothing Then
                     strTxt = strTxt & str.ToString
                 Else
