@@ -87,10 +87,7 @@ Public Class RuleTests
                 End Sub,
                 Sub(main As Form1) main.delToolStripMenuItem.PerformClick(),
                 Sub(main As Form1) main.ClsToolStripMenuItem.PerformClick()}
-            Fresh()
-            Dim list As String = Gb2312("词.txt", "甲", "乙")
-            File.WriteAllText(IniPath, "[Config]" & vbLf & "关键词路径=" & list)
-            empty(Restart())
+            empty(Fresh("关键词路径=" & Gb2312("词.txt", "甲", "乙")))
             Assert.DoesNotContain("词.txt", Ini())
         Next
     End Sub
