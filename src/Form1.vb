@@ -223,6 +223,8 @@ Public Class Form1
             Dim sr As New System.IO.StreamReader(iprTxt, System.Text.Encoding.GetEncoding("gb2312"))
             Do While Not sr.EndOfStream
                 Dim itemQQ As String = sr.ReadLine.ToString
+                ' A blank line would be an empty keyword, which every line holds.
+                If itemQQ = Nothing Then Continue Do
                 CheckedListBox1.Items.Add(itemQQ)
                 CheckedListBox1.SetItemChecked(CheckedListBox1.Items.Count - 1, True)
 

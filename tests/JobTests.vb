@@ -17,7 +17,7 @@ Public Class JobTests
     <Fact>
     Public Sub ImportKeywordsChecksEachLineAndStoresThePath()
         Dim main As Form1 = Fresh()
-        Dim list As String = Gb2312("词.txt", "甲", "乙")
+        Dim list As String = Gb2312("词.txt", "甲", "", "乙")
         Choose(list)
         main.Button1.PerformClick()
         Assert.Equal({"甲", "乙"}, Keywords(main))
