@@ -84,6 +84,7 @@ Public Class Form1
                     Dim result As Boolean = InStr(strLine, sTem)
                     If result Then
                         If Not ArList.Contains(strLine) Then
+                            ArList.Add(strLine)
                             If iBl Then
                                 strLine = strLine & "====>" & item
                             End If
@@ -93,7 +94,6 @@ Public Class Form1
 
                                 iText = iText & vbCrLf & strLine
                             End If
-                            ArList.Add(strLine)
                             ' Matches are batched and handed to the UI thread once the buffer
                             ' passes 5000 characters, which keeps Invoke calls few. Whatever is
                             ' left is flushed after each file.

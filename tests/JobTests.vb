@@ -71,7 +71,7 @@ Public Class JobTests
     <Fact>
     Public Sub MarkSourceEndsEachLineWithItsDocumentAndIsStored()
         Dim main As Form1 = Fresh("关键词路径=" & Gb2312("词.txt", "苹果"))
-        Dim doc As String = Gb2312("a.txt", "我有苹果")
+        Dim doc As String = Gb2312("a.txt", "我有苹果", "我有苹果")
         Choose(doc)
         main.Button3.PerformClick()
         main.CheckBox2.Checked = True
