@@ -32,7 +32,7 @@ Public Class Form1
             If GuanJianCi = Nothing Then
                 GuanJianCi = GuanJianCi & I.ToString
             Else
-                GuanJianCi = GuanJianCi & "," & I.ToString
+                GuanJianCi = GuanJianCi & vbNullChar & I.ToString
             End If
         Next
         For Each LVi As ListViewItem In ListView1.Items
@@ -40,7 +40,7 @@ Public Class Form1
                 TxtUrl = LVi.SubItems(1).Text
             Else
 
-                TxtUrl = TxtUrl & "," & LVi.SubItems(1).Text
+                TxtUrl = TxtUrl & vbNullChar & LVi.SubItems(1).Text
             End If
         Next
         If GuanJianCi = Nothing Then MessageBox.Show("缺少关键词，请选择关键词或者导入关键词", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
@@ -67,55 +67,60 @@ Public Class Form1
     ''' </summary>
     Private Sub SouSuo()
         Dim ix As Integer = 0
-        Dim sr As System.IO.StreamReader
+        Dim sr As System.IO.StreamReader = Nothing
         Dim iText As String = ""
         ' Start time for the elapsed seconds shown by ShowLv.
         iTime = Now
-        ' Paths and keywords travel as comma-joined strings, so a keyword that itself contains a
-        ' comma is searched as two separate keywords.
-        For Each item In TxtUrl.Split(",")
-            sr = New StreamReader(item, System.Text.Encoding.GetEncoding("GB2312"))
-            Do While Not sr.EndOfStream
+        ' Paths and keywords travel joined by vbNullChar, which neither a path nor a keyword holds.
+        For Each item In TxtUrl.Split(vbNullChar)
+            Try
+                sr = New StreamReader(item, System.Text.Encoding.GetEncoding("GB2312"))
+                Do While Not sr.EndOfStream
            
-                Dim strLine As String = sr.ReadLine
-                For Each sTem In GuanJianCi.Split(",")
-                    ' InStr returns the 1-based position of the keyword, or 0 when it is absent,
-                    ' so the Boolean is True for any hit.
-                    Dim result As Boolean = InStr(strLine, sTem)
-                    If result Then
-                        If Not ArList.Contains(strLine) Then
-                            ArList.Add(strLine)
-                            If iBl Then
-                                strLine = strLine & "====>" & item
-                            End If
-                            If iText = Nothing Then
-                                iText = strLine
-                            Else
+                    Dim strLine As String = sr.ReadLine
+                    For Each sTem In GuanJianCi.Split(vbNullChar)
+                        ' InStr returns the 1-based position of the keyword, or 0 when it is absent,
+                        ' so the Boolean is True for any hit.
+                        Dim result As Boolean = InStr(strLine, sTem)
+                        If result Then
+                            If Not ArList.Contains(strLine) Then
+                                ArList.Add(strLine)
+                                If iBl Then
+                                    strLine = strLine & "====>" & item
+                                End If
+                                If iText = Nothing Then
+                                    iText = strLine
+                                Else
 
-                                iText = iText & vbCrLf & strLine
+                                    iText = iText & vbCrLf & strLine
+                                End If
+                                ' Matches are batched and handed to the UI thread once the buffer
+                                ' passes 5000 characters, which keeps Invoke calls few. Whatever is
+                                ' left is flushed after each file.
+                                If iText.Length > 5000 Then
+                                    ' TextBox1 may only be touched on the UI thread, and Invoke blocks
+                                    ' this worker until the text is appended.
+                                    Me.Invoke(New System.Threading.ContextCallback(AddressOf XianShiTxt), iText)
+                                    iText = Nothing
+                                End If
+                                ' One keyword hit is enough. Leaving here stops a line from being
+                                ' added once for each keyword it matches.
+                                Exit For
                             End If
-                            ' Matches are batched and handed to the UI thread once the buffer
-                            ' passes 5000 characters, which keeps Invoke calls few. Whatever is
-                            ' left is flushed after each file.
-                            If iText.Length > 5000 Then
-                                ' TextBox1 may only be touched on the UI thread, and Invoke blocks
-                                ' this worker until the text is appended.
-                                Me.Invoke(New System.Threading.ContextCallback(AddressOf XianShiTxt), iText)
-                                iText = Nothing
-                            End If
-                            ' One keyword hit is enough. Leaving here stops a line from being
-                            ' added once for each keyword it matches.
-                            Exit For
+
                         End If
-
-                    End If
-                Next
-                ' Counts every line read across all files, and is reset only when a new search
-                ' starts.
-                iB = iB + 1
-            Loop
-            sr.Dispose()
-            sr.Close()
+                    Next
+                    ' Counts every line read across all files, and is reset only when a new search
+                    ' starts.
+                    iB = iB + 1
+                Loop
+            Catch ex As Exception When Not TypeOf ex Is ThreadAbortException
+                ' A document moved, deleted or locked since it was imported is reported and skipped.
+                Me.Invoke(New MethodInvoker(Sub() MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)))
+            Finally
+                ' Also runs when Stop aborts the thread, so the document is not left open.
+                If sr IsNot Nothing Then sr.Dispose() : sr.Close()
+            End Try
             If iText = Nothing Then
             Else
                 Me.Invoke(New System.Threading.ContextCallback(AddressOf XianShiTxt), iText)

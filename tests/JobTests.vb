@@ -54,16 +54,19 @@ Public Class JobTests
 
     <Fact>
     Public Sub SearchShowsEachMatchingLineOfEveryDocument()
-        Dim main As Form1 = Fresh("关键词路径=" & Gb2312("词.txt", "苹果", "香蕉"))
-        Choose(Gb2312("a.txt", "我有苹果", "没有", "香蕉好吃"), Gb2312("b.txt", "无关", "买香蕉"))
+        Dim main As Form1 = Fresh("关键词路径=" & Gb2312("词.txt", "苹果", "香蕉", "梨,桃"))
+        Dim gone As String = Gb2312("c.txt", "苹果")
+        Choose(Gb2312("a,1.txt", "我有苹果", "没有", "香蕉好吃"), gone, Gb2312("b.txt", "无关", "买香蕉", "只有梨"))
         main.Button3.PerformClick()
+        File.Delete(gone)
         main.Button5.PerformClick()
         WaitFor(Function() main.Button5.Enabled)
         Assert.Equal({"我有苹果", "香蕉好吃", "买香蕉"}, main.TextBox1.Lines)
+        Assert.Contains(gone, Boxes.Single())
         Assert.All(main.ListView1.Items.Cast(Of ListViewItem)(), Sub(row) Assert.Equal("已完成", row.SubItems(2).Text))
-        Assert.Equal("2/2 个   ", main.ToolStripStatusLabel4.Text)
+        Assert.Equal("3/3 个   ", main.ToolStripStatusLabel4.Text)
         Assert.Equal("3 条 ", main.ToolStripStatusLabel6.Text)
-        Assert.Equal("5 条数据 ", main.ToolStripStatusLabel8.Text)
+        Assert.Equal("6 条数据 ", main.ToolStripStatusLabel8.Text)
         Assert.EndsWith(" 秒", main.ToolStripStatusLabel10.Text)
         Assert.False(main.Button6.Enabled)
     End Sub
