@@ -198,9 +198,9 @@ Public Class Form1
             importTxt(curUrl)
             ' If a stored value does not convert to Boolean, the Catch below skips every later
             ' setting, so CheckBox2 stays unchecked.
-            Dim ic As Boolean = INI.GetINI("Config", "显示卡", "", iniPath)
+            Dim ic As Boolean = INI.GetINI("Config", "显示卡", "False", iniPath)
             If ic Then GroupBox1.Visible = False
-            CheckBox2.Checked = INI.GetINI("Config", "标记出处", "", iniPath)
+            CheckBox2.Checked = INI.GetINI("Config", "标记出处", "False", iniPath)
         Catch
 
         End Try
