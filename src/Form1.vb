@@ -345,10 +345,12 @@ Public Class Form1
         Next
         Button5.Enabled = True
         Button6.Enabled = False
+        thThreadRead.Abort()
+        ' The worker is waited for, so it no longer writes to the list that is cleared here.
+        thThreadRead.Join()
         ' Clearing the seen-lines list lets the next search report lines already found in this
         ' one.
         ArList.Clear()
-        thThreadRead.Abort()
     End Sub
 
     Private Sub ListView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
