@@ -49,14 +49,14 @@ Partial Class Form1
         Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.adToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.delDqhToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.delToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.qxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.qbxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextMenuStrip2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.delDxhToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenLocationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.delXzhToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClsLVToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -242,7 +242,7 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.ToolStripSeparator1, Me.adToolStripMenuItem, Me.delToolStripMenuItem, Me.ClsToolStripMenuItem, Me.ToolStripSeparator2, Me.qxToolStripMenuItem, Me.qbxToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.ToolStripSeparator1, Me.delDqhToolStripMenuItem, Me.delToolStripMenuItem, Me.ClsToolStripMenuItem, Me.ToolStripSeparator2, Me.qxToolStripMenuItem, Me.qbxToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(161, 170)
         '
@@ -263,11 +263,11 @@ Partial Class Form1
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(157, 6)
         '
-        'adToolStripMenuItem
+        'delDqhToolStripMenuItem
         '
-        Me.adToolStripMenuItem.Name = "adToolStripMenuItem"
-        Me.adToolStripMenuItem.Size = New System.Drawing.Size(160, 22)
-        Me.adToolStripMenuItem.Text = "删除当前行"
+        Me.delDqhToolStripMenuItem.Name = "delDqhToolStripMenuItem"
+        Me.delDqhToolStripMenuItem.Size = New System.Drawing.Size(160, 22)
+        Me.delDqhToolStripMenuItem.Text = "删除当前行"
         '
         'delToolStripMenuItem
         '
@@ -300,15 +300,15 @@ Partial Class Form1
         '
         'ContextMenuStrip2
         '
-        Me.ContextMenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.delDxhToolStripMenuItem, Me.ToolStripSeparator3, Me.delXzhToolStripMenuItem, Me.ClsLVToolStripMenuItem, Me.ToolStripSeparator4, Me.QxToolStripMenuItem1, Me.QbxToolStripMenuItem1})
+        Me.ContextMenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenLocationToolStripMenuItem, Me.ToolStripSeparator3, Me.delXzhToolStripMenuItem, Me.ClsLVToolStripMenuItem, Me.ToolStripSeparator4, Me.QxToolStripMenuItem1, Me.QbxToolStripMenuItem1})
         Me.ContextMenuStrip2.Name = "ContextMenuStrip2"
         Me.ContextMenuStrip2.Size = New System.Drawing.Size(149, 126)
         '
-        'delDxhToolStripMenuItem
+        'OpenLocationToolStripMenuItem
         '
-        Me.delDxhToolStripMenuItem.Name = "delDxhToolStripMenuItem"
-        Me.delDxhToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
-        Me.delDxhToolStripMenuItem.Text = "打开文件位置"
+        Me.OpenLocationToolStripMenuItem.Name = "OpenLocationToolStripMenuItem"
+        Me.OpenLocationToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.OpenLocationToolStripMenuItem.Text = "打开文件位置"
         '
         'ToolStripSeparator3
         '
@@ -469,12 +469,12 @@ Partial Class Form1
     Friend WithEvents Button6 As System.Windows.Forms.Button
     Friend WithEvents CheckedListBox1 As System.Windows.Forms.CheckedListBox
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents adToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents delDqhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents delToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents qxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents qbxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents delDxhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenLocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents delXzhToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QxToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QbxToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

@@ -366,14 +366,14 @@ Public Class Form1
 
     End Sub
 
-    Private Sub delDxhToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delDxhToolStripMenuItem.Click
+    Private Sub OpenLocationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenLocationToolStripMenuItem.Click
 
         Dim str As String = Path.GetDirectoryName(ListView1.SelectedItems.Item(0).SubItems(1).Text)
         Process.Start(str)
 
     End Sub
 
-    Private Sub adToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adToolStripMenuItem.Click
+    Private Sub delDqhToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delDqhToolStripMenuItem.Click
         CheckedListBox1.Items.Remove(CheckedListBox1.SelectedItem)
         ToolStripStatusLabel2.Text = CheckedListBox1.Items.Count & " 个   "
         ' With the list empty, the stored path is blanked, so the next start falls back to 关键字.txt

@@ -120,7 +120,7 @@ Public Class JobTests
         main.qbxToolStripMenuItem.PerformClick()
         Assert.Equal(0, main.CheckedListBox1.CheckedItems.Count)
         main.CheckedListBox1.SelectedIndex = 0
-        main.adToolStripMenuItem.PerformClick()
+        main.delDqhToolStripMenuItem.PerformClick()
         main.CheckedListBox1.SetItemChecked(1, True)
         main.delToolStripMenuItem.PerformClick()
         Assert.Equal({"乙"}, Keywords(main))

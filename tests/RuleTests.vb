@@ -80,10 +80,10 @@ Public Class RuleTests
         For Each empty As Action(Of Form1) In {
                 Sub(main As Form1)
                     main.CheckedListBox1.SelectedIndex = 0
-                    main.adToolStripMenuItem.PerformClick()
+                    main.delDqhToolStripMenuItem.PerformClick()
                     Assert.Contains("词.txt", Ini())
                     main.CheckedListBox1.SelectedIndex = 0
-                    main.adToolStripMenuItem.PerformClick()
+                    main.delDqhToolStripMenuItem.PerformClick()
                 End Sub,
                 Sub(main As Form1) main.delToolStripMenuItem.PerformClick(),
                 Sub(main As Form1) main.ClsToolStripMenuItem.PerformClick()}
