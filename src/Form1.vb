@@ -6,13 +6,13 @@ Public Class Form1
     Dim GuanJianCi As String
     Dim TxtUrl As String
     Dim iTime As Date
-    Dim iB As Long = 0
+    Dim iLineCount As Long = 0
     Dim iniPath As String = AppDomain.CurrentDomain.SetupInformation.ApplicationBase + "User.ini"
     ''' <summary>
     ''' Lines already reported in the current search; cleared when a search ends or is stopped.
     ''' </summary>
-    Dim ArList As New ArrayList
-    Dim iBl As Boolean = False
+    Dim ReportedLines As New ArrayList
+    Dim iMarkSource As Boolean = False
 #Region "搜索开始"
     ''' <summary>
     ''' Collects the checked keywords and listed paths, resets the row states and counters, then
@@ -55,9 +55,9 @@ Public Class Form1
         Button5.Enabled = False
         Button6.Enabled = True
         TextBox1.Clear()
-        iB = 0
+        iLineCount = 0
 
-        ' Started last so the worker sees iB at zero and an empty TextBox1.
+        ' Started last so the worker sees iLineCount at zero and an empty TextBox1.
         thThreadRead.Start()
 
     End Sub
@@ -83,9 +83,9 @@ Public Class Form1
                         ' so the Boolean is True for any hit.
                         Dim result As Boolean = InStr(strLine, sTem)
                         If result Then
-                            If Not ArList.Contains(strLine) Then
-                                ArList.Add(strLine)
-                                If iBl Then
+                            If Not ReportedLines.Contains(strLine) Then
+                                ReportedLines.Add(strLine)
+                                If iMarkSource Then
                                     strLine = strLine & "====>" & item
                                 End If
                                 If iText = Nothing Then
@@ -112,7 +112,7 @@ Public Class Form1
                     Next
                     ' Counts every line read across all files, and is reset only when a new search
                     ' starts.
-                    iB = iB + 1
+                    iLineCount = iLineCount + 1
                 Loop
             Catch ex As Exception When Not TypeOf ex Is ThreadAbortException
                 ' A document moved, deleted or locked since it was imported is reported and skipped.
@@ -132,7 +132,7 @@ Public Class Form1
             ix = ix + 1
         Next
         iText = Nothing
-        ArList.Clear()
+        ReportedLines.Clear()
         thThreadRead.Abort()
     End Sub
 
@@ -154,7 +154,7 @@ Public Class Form1
         ToolStripStatusLabel10.Text = DateDiff("s", iTime, Now) & " 秒"
         ToolStripStatusLabel4.Text = ix + 1 & "/" & ListView1.Items.Count & " 个   "
         ToolStripStatusLabel6.Text = TextBox1.Lines.Length & " 条 "
-        ToolStripStatusLabel8.Text = iB & " 条数据 "
+        ToolStripStatusLabel8.Text = iLineCount & " 条数据 "
     End Sub
     Private Sub XianShiTxt(ByVal sTxt As String)
 
@@ -167,7 +167,7 @@ Public Class Form1
         End If
         sTxt = Nothing
         ToolStripStatusLabel6.Text = TextBox1.Lines.Length & " 条 "
-        ToolStripStatusLabel8.Text = iB & " 条数据 "
+        ToolStripStatusLabel8.Text = iLineCount & " 条数据 "
 
     End Sub
 #End Region
@@ -350,7 +350,7 @@ Public Class Form1
         thThreadRead.Join()
         ' Clearing the seen-lines list lets the next search report lines already found in this
         ' one.
-        ArList.Clear()
+        ReportedLines.Clear()
     End Sub
 
     Private Sub ListView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
@@ -496,10 +496,10 @@ Public Class Form1
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
-        ' The worker reads iBl on every match, so toggling it during a search changes only later
-        ' matches.
-        iBl = CheckBox2.Checked
-        INI.WriteINI("Config", "标记出处", iBl, iniPath)
+        ' The worker reads iMarkSource on every match, so toggling it during a search changes only
+        ' later matches.
+        iMarkSource = CheckBox2.Checked
+        INI.WriteINI("Config", "标记出处", iMarkSource, iniPath)
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
