@@ -78,10 +78,10 @@ Public Class Form1
                 Do While Not sr.EndOfStream
            
                     Dim strLine As String = sr.ReadLine
-                    For Each sTem In GuanJianCi.Split(vbNullChar)
+                    For Each strKeyword In GuanJianCi.Split(vbNullChar)
                         ' InStr returns the 1-based position of the keyword, or 0 when it is absent,
                         ' so the Boolean is True for any hit.
-                        Dim result As Boolean = InStr(strLine, sTem)
+                        Dim result As Boolean = InStr(strLine, strKeyword)
                         If result Then
                             If Not ReportedLines.Contains(strLine) Then
                                 ReportedLines.Add(strLine)
@@ -227,10 +227,10 @@ Public Class Form1
             ' Keyword files are read as GB2312, the same as the searched documents.
             Dim sr As New System.IO.StreamReader(iprTxt, System.Text.Encoding.GetEncoding("gb2312"))
             Do While Not sr.EndOfStream
-                Dim itemQQ As String = sr.ReadLine.ToString
+                Dim strKeyword As String = sr.ReadLine.ToString
                 ' A blank line would be an empty keyword, which every line holds.
-                If itemQQ = Nothing Then Continue Do
-                CheckedListBox1.Items.Add(itemQQ)
+                If strKeyword = Nothing Then Continue Do
+                CheckedListBox1.Items.Add(strKeyword)
                 CheckedListBox1.SetItemChecked(CheckedListBox1.Items.Count - 1, True)
 
                 ' The check runs after the add, so the list stops at 251 keywords, which matches
@@ -268,11 +268,11 @@ Public Class Form1
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             TxtUrl = Nothing
             For Each File In OpenFileDialog1.FileNames
-                Dim ics As New ListViewItem
-                ics.Text = System.IO.Path.GetFileName(File)
-                ics.SubItems.Add(File)
-                ics.SubItems.Add("未进行")
-                ListView1.Items.Add(ics)
+                Dim Lvi As New ListViewItem
+                Lvi.Text = System.IO.Path.GetFileName(File)
+                Lvi.SubItems.Add(File)
+                Lvi.SubItems.Add("未进行")
+                ListView1.Items.Add(Lvi)
             Next
             For i As Integer = 0 To ListView1.Items.Count - 1
                 ' Same scheme as the keyword list, compared on the path column, so a re-imported
@@ -303,11 +303,11 @@ Public Class Form1
         End With
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                Dim ip As String
-                ip = SaveFileDialog1.FileName
+                Dim strPath As String
+                strPath = SaveFileDialog1.FileName
                 ' False means overwrite; the dialog has already asked before replacing a file.
-                My.Computer.FileSystem.WriteAllText(ip, TextBox1.Text, False)
-                MsgBox("文本保存完成！" & vbCrLf & vbCrLf & "保存路径：" & ip)
+                My.Computer.FileSystem.WriteAllText(strPath, TextBox1.Text, False)
+                MsgBox("文本保存完成！" & vbCrLf & vbCrLf & "保存路径：" & strPath)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
