@@ -80,9 +80,8 @@ Public Class Form1
                     Dim strLine As String = sr.ReadLine
                     For Each strKeyword In GuanJianCi.Split(vbNullChar)
                         ' InStr returns the 1-based position of the keyword, or 0 when it is absent,
-                        ' so the Boolean is True for any hit.
-                        Dim result As Boolean = InStr(strLine, strKeyword)
-                        If result Then
+                        ' so the condition holds for any hit.
+                        If InStr(strLine, strKeyword) Then
                             If Not ReportedLines.Contains(strLine) Then
                                 ReportedLines.Add(strLine)
                                 If iMarkSource Then
@@ -198,8 +197,7 @@ Public Class Form1
             importTxt(curUrl)
             ' If a stored value does not convert to Boolean, the Catch below skips every later
             ' setting, so CheckBox2 stays unchecked.
-            Dim ic As Boolean = INI.GetINI("Config", "显示卡", "False", iniPath)
-            If ic Then GroupBox1.Visible = False
+            If INI.GetINI("Config", "显示卡", "False", iniPath) Then GroupBox1.Visible = False
             CheckBox2.Checked = INI.GetINI("Config", "标记出处", "False", iniPath)
         Catch
 
@@ -227,7 +225,7 @@ Public Class Form1
             ' Keyword files are read as GB2312, the same as the searched documents.
             Dim sr As New System.IO.StreamReader(iprTxt, System.Text.Encoding.GetEncoding("gb2312"))
             Do While Not sr.EndOfStream
-                Dim strKeyword As String = sr.ReadLine.ToString
+                Dim strKeyword As String = sr.ReadLine
                 ' A blank line would be an empty keyword, which every line holds.
                 If strKeyword = Nothing Then Continue Do
                 CheckedListBox1.Items.Add(strKeyword)
@@ -324,7 +322,6 @@ Public Class Form1
     End Sub
 
     Private Sub CheckedListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CheckedListBox1.MouseDown
-        Dim myPos As Drawing.Point = CheckedListBox1.PointToClient(MousePosition) '获取鼠标位置
         If e.Button = Windows.Forms.MouseButtons.Right Then
             If CheckedListBox1.Items.Count > 0 And (CheckedListBox1.SelectedItems.Count <> 0) Then
                 ContextMenuStrip1.Show(MousePosition) '在指定位置显示菜单（浮动菜单与鼠标最后按下位置关联）
@@ -354,7 +351,6 @@ Public Class Form1
     End Sub
 
     Private Sub ListView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
-        Dim myPos As Drawing.Point = ListView1.PointToClient(MousePosition) '获取鼠标位置
         If e.Button = Windows.Forms.MouseButtons.Right Then
             If ListView1.Items.Count > 0 And (ListView1.SelectedItems.Count <> 0) Then
                 ContextMenuStrip2.Show(MousePosition) '在指定位置显示菜单（浮动菜单与鼠标最后按下位置关联）
@@ -451,10 +447,8 @@ Public Class Form1
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
         Try
-            Dim copenTxt As String
-            copenTxt = INI.GetINI("Config", "关键词路径", "", iniPath)
             ' An empty or missing path makes Process.Start throw, which the warning below reports.
-            Process.Start(copenTxt)
+            Process.Start(INI.GetINI("Config", "关键词路径", "", iniPath))
         Catch ex As Exception
             MessageBox.Show("打开文件失败，请先保存文件再打开！", "无法打开", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
